@@ -174,12 +174,11 @@ Public Class Form1
         sProtokoll = sProtokoll & "Kombinationssequenzen:" & sZeile
 
         ' Bit ii of i picks parent 1 (0) or parent 2 (1) for position ii+1. So the 4^n values of i
-        ' cover every per-position choice over the 2n positions. Positions past the end add
-        ' nothing because Mid returns "" there. Example with n=1, "AA" and "aa": i=0..3 gives AA,
-        ' aA, Aa, aa.
+        ' cover every per-position choice over the 2n positions. Example with n=1, "AA" and "aa":
+        ' i=0..3 gives AA, aA, Aa, aa.
         For i = 0 To ((2 ^ lMerkmale) ^ 2) - 1 ' für jedes Merkmal ..
 
-            For ii = 0 To (2 ^ lMerkmale) - 1
+            For ii = 0 To (2 * lMerkmale) - 1
 
                 If (i And 2 ^ ii) = 0 Then
                     sMerkmalsausprägung(i) = sMerkmalsausprägung(i) & Mid(txtVater.Text, ii + 1, 1)
