@@ -1,5 +1,3 @@
-Imports Xunit
-
 ' Drives the window as a user does: both parents typed in, the button pressed, the result box read.
 Public Class Form1Tests
 
