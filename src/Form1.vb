@@ -199,15 +199,21 @@ Public Class Form1
 
         ' The dominant count for trait i is kept at index 2i and the recessive count at 2i+1.
         ReDim iAnzahlAusprägungen(0 To (lMerkmale * 2)) ' Dimension anpassen für äußerliche Unterscheidbarkeit
+        ' Each trait's letter once, in the order it first occurs, so "ABAB" gives "AB" as "AABB" does.
+        sBuchstabe = ""
+        For i = 1 To Len(txtVater.Text)
+            If InStr(UCase(sBuchstabe), UCase(Mid(txtVater.Text, i, 1))) = 0 Then
+                sBuchstabe = sBuchstabe & Mid(txtVater.Text, i, 1)
+            End If
+        Next i
 
         For i = 0 To lMerkmale - 1 ' Schleife für jedes Chromosom
 
             For ii = 0 To ((2 ^ lMerkmale) ^ 2) - 1 ' mit jeder Kombination
 
-                ' Trait i is read from position 2i+1, so each letter's two copies are expected
-                ' side by side, as in "AABBCC". A combination shows the dominant trait when the
-                ' upper-case letter occurs anywhere in it, which needs a case-sensitive InStr.
-                If InStr(sMerkmalsausprägung(ii), UCase(Mid(txtVater.Text, (i * 2) + 1, 1))) > 0 Then ' Dominanz des Nachkommen
+                ' A combination shows the dominant trait when the upper-case letter occurs
+                ' anywhere in it, which needs a case-sensitive InStr.
+                If InStr(sMerkmalsausprägung(ii), UCase(Mid(sBuchstabe, i + 1, 1))) > 0 Then ' Dominanz des Nachkommen
                     iAnzahlAusprägungen(i * 2) = iAnzahlAusprägungen(i * 2) + 1 'Anzahl der Ausprägung erhöhen
                 Else
                     iAnzahlAusprägungen((i * 2) + 1) = iAnzahlAusprägungen((i * 2) + 1) + 1 ' Anzahl der Ausprägungen erhöhen
@@ -216,9 +222,9 @@ Public Class Form1
             Next ' Nächste Kombination
             ' The divisor is the total of 4^n combinations. Example: "AA" with "aa" gives A:
             ' 100.00 % and a: 0.00 %.
-            sProtokoll = sProtokoll & UCase(Mid(txtVater.Text, (i * 2) + 1, 1)) & ": " & _
+            sProtokoll = sProtokoll & UCase(Mid(sBuchstabe, i + 1, 1)) & ": " & _
                 (((100 * iAnzahlAusprägungen(i * 2)) / ((2 ^ lMerkmale) ^ 2)).ToString("0.00")) & " %" & sZeile ' Ergebnis mit Prozentzahl
-            sProtokoll = sProtokoll & LCase(Mid(txtVater.Text, (i * 2) + 1, 1)) & ": " & _
+            sProtokoll = sProtokoll & LCase(Mid(sBuchstabe, i + 1, 1)) & ": " & _
                 (((100 * iAnzahlAusprägungen((i * 2) + 1)) / ((2 ^ lMerkmale) ^ 2)).ToString("0.00")) & " %" & sZeile ' Ergebnis mit Prozentzahl
         Next i ' nächstes Merkmal
 

@@ -43,6 +43,15 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' The two copies of a letter need not stand side by side: each trait is still reported once.
+    <Fact>
+    Public Sub GetrenntePaareWerdenJeMerkmalAusgewertet()
+        Using f = Kreuzen("ABAB", "abab")
+            Assert.EndsWith("A: " & (75).ToString("0.00") & " %" & vbCrLf & "a: " & (25).ToString("0.00") & " %" & vbCrLf &
+                "B: " & (75).ToString("0.00") & " %" & vbCrLf & "b: " & (25).ToString("0.00") & " %" & vbCrLf & vbCrLf, f.txtErgebnis.Text)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("", "", "Fehler: Es wurden keine Merkmale eingegeben!")>
     <InlineData("AABB", "aab", "Fehler: Die beiden Merkmalssequenzen sind unterschiedlich lang!")>
