@@ -28,9 +28,8 @@ Public Class Form1
 
         ' alle Nicht-Buchstaben aus dem eingegebenen String löschen
         For i = 1 To Len(txtVater.Text)
-            ' Only characters whose codes lie between "A" and "z" are kept. This range also admits
-            ' the six codes between "Z" and "a".
-            If Asc(Mid(txtVater.Text, i, 1)) >= Asc("A") And Asc(Mid(txtVater.Text, i, 1)) <= Asc("z") Then
+            ' Only the letters "A" to "Z" and "a" to "z" are kept.
+            If Mid(txtVater.Text, i, 1) Like "[A-Za-z]" Then
                 sBuchstabe = sBuchstabe & Mid(txtVater.Text, i, 1) ' Ergebnis
             End If
         Next i
@@ -41,7 +40,7 @@ Public Class Form1
 
         ' alle Nicht-Buchstaben aus dem eingegebenen String löschen
         For i = 1 To Len(txtMutter.Text)
-            If Asc(Mid(txtMutter.Text, i, 1)) >= Asc("A") And Asc(Mid(txtMutter.Text, i, 1)) <= Asc("z") Then
+            If Mid(txtMutter.Text, i, 1) Like "[A-Za-z]" Then
                 sBuchstabe = sBuchstabe & Mid(txtMutter.Text, i, 1) ' Ergebnis
             End If
         Next i
