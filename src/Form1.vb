@@ -11,7 +11,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
+    Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         Dim sVaterchromosom(128) As Char, sMutterchromosom(128) As Char, sKombinationen As String, sVaterzeichen As String, sMutterzeichen As String
         Dim sProtokoll As String = "", sMerkmalsausprägung() As String, i As Integer, ii As Integer, iii As Integer, iiii As Integer, iiiii As Integer
 
