@@ -20,7 +20,7 @@ Public Class Form1
         Dim iAnzahlChromosomen As Integer, iStellungChromosomen As Integer
         Dim sBuchstabe As String = ""
         Dim sMutterKleinbuchstabe As String ' aus Mutter
-        Dim sMetzgerKleinbuchstabe As String
+        Dim sVaterKleinbuchstabe As String
         Dim sKleinbuchstabe As String ' der Nachkomme
         Dim iZentrierung As Integer
         Dim iZeile As Integer
