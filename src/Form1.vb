@@ -110,7 +110,7 @@ Public Class Form1
         ReDim iVerhältnis(0 To 2 ^ lMerkmale) '  Arbeitsspeicher reservieren (verhältnis zueinander)
         ReDim sMerkmalsausprägung(0 To (2 ^ lMerkmale) ^ 2)
 
-        sZeile = Chr(13) & Chr(10) ' Zeilentrenner
+        sZeile = vbCrLf ' Zeilentrenner
         sProtokoll = "Protokoll:" & sZeile
         ' The number of combinations grows as 4^n. Example: n=3 gives 64 and n=8 gives 65536.
         sProtokoll = sProtokoll & "Anzahl Kombinationen: " & ((2 ^ lMerkmale) ^ 2).ToString & sZeile
