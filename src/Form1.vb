@@ -114,7 +114,7 @@ Public Class Form1
         sProtokoll = "Protokoll:" & sZeile
         ' The number of combinations grows as 4^n. Example: n=3 gives 64 and n=8 gives 65536.
         sProtokoll = sProtokoll & "Anzahl Kombinationen: " & ((2 ^ lMerkmale) ^ 2).ToString & sZeile
-        sProtokoll = sProtokoll & "Äußerliche Unterscheidbarkeit bei völliger Dominanz: " & (2 ^ CSng(lblMerkmale.Text)).ToString & sZeile
+        sProtokoll = sProtokoll & "Äußerliche Unterscheidbarkeit bei völliger Dominanz: " & (2 ^ lMerkmale).ToString & sZeile
 
         '*********************************************
         '* Berechnung nach dem Pascal´schen Dreieck  *
